@@ -50,6 +50,8 @@ Public Class Form1
             SetWindowPos(hwnd, HWND_TOP, 0, 0, 0, 0, SWP_HIDEWINDOW)
             CoverWholeScreen(Me)
         Else
+            ' Normal first: Mono's Form.SetVisibleCore uses the handle of a closed form that is Maximized.
+            Me.WindowState = FormWindowState.Normal
             Close()
         End If
 
