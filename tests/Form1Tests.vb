@@ -6,12 +6,16 @@ Public Class Form1Tests
         Return frm
     End Function
 
-    <Fact>
-    Public Sub StartsBorderlessWithNoCaption()
-        Dim frm As Form1 = StartForm1()
+    Private Sub AssertBorderlessWithNoCaption(ByVal frm As Form1)
         Assert.Equal(FormBorderStyle.None, frm.FormBorderStyle)
         Assert.Equal("", frm.Text)
         Assert.False(frm.ControlBox)
+    End Sub
+
+    <Fact>
+    Public Sub StartsBorderlessWithNoCaption()
+        Dim frm As Form1 = StartForm1()
+        AssertBorderlessWithNoCaption(frm)
         frm.Close()
     End Sub
 
@@ -50,15 +54,11 @@ Public Class Form1Tests
         Assert.True(frm.ControlBox)
 
         frm.MaximizeToolStripMenuItem.PerformClick()
-        Assert.Equal(FormBorderStyle.None, frm.FormBorderStyle)
-        Assert.Equal("", frm.Text)
-        Assert.False(frm.ControlBox)
+        AssertBorderlessWithNoCaption(frm)
 
         frm.ToolStripMenuItem1.PerformClick()
         frm.MinimizeToolStripMenuItem.PerformClick()
-        Assert.Equal(FormBorderStyle.None, frm.FormBorderStyle)
-        Assert.Equal("", frm.Text)
-        Assert.False(frm.ControlBox)
+        AssertBorderlessWithNoCaption(frm)
         frm.Close()
     End Sub
 
