@@ -118,7 +118,6 @@ Public Class Form1
         Me.FormBorderStyle = Windows.Forms.FormBorderStyle.Sizable
         Dim hwnd As Integer = FindWindow("Shell_traywnd", "")
         SetWindowPos(hwnd, HWND_TOP, 0, 0, 0, 0, SWP_SHOWWINDOW)
-        CoverWholeScreen(Me)
     End Sub
     Private Sub StackToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StackToolStripMenuItem.Click
         Dim uri As New Uri("http://labs.digg.com/stack/main.swf")
