@@ -32,7 +32,7 @@ Partial Class Form1
         Me.StackToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator()
         Me.MinimizeToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.RestoreToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.MaximizeToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.AboutToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
@@ -105,7 +105,7 @@ Partial Class Form1
         '
         'OptionsToolStripMenuItem
         '
-        Me.OptionsToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ArcToolStripMenuItem, Me.BigSpyToolStripMenuItem, Me.SwarmToolStripMenuItem, Me.StackToolStripMenuItem, Me.ToolStripSeparator1, Me.MinimizeToolStripMenuItem, Me.ToolStripMenuItem1, Me.MaximizeToolStripMenuItem})
+        Me.OptionsToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ArcToolStripMenuItem, Me.BigSpyToolStripMenuItem, Me.SwarmToolStripMenuItem, Me.StackToolStripMenuItem, Me.ToolStripSeparator1, Me.MinimizeToolStripMenuItem, Me.RestoreToolStripMenuItem, Me.MaximizeToolStripMenuItem})
         Me.OptionsToolStripMenuItem.Name = "OptionsToolStripMenuItem"
         Me.OptionsToolStripMenuItem.Size = New System.Drawing.Size(56, 20)
         Me.OptionsToolStripMenuItem.Text = "&Options"
@@ -133,11 +133,11 @@ Partial Class Form1
         Me.MinimizeToolStripMenuItem.Size = New System.Drawing.Size(152, 22)
         Me.MinimizeToolStripMenuItem.Text = "&Minimize"
         '
-        'ToolStripMenuItem1
+        'RestoreToolStripMenuItem
         '
-        Me.ToolStripMenuItem1.Name = "ToolStripMenuItem1"
-        Me.ToolStripMenuItem1.Size = New System.Drawing.Size(152, 22)
-        Me.ToolStripMenuItem1.Text = "&Restore"
+        Me.RestoreToolStripMenuItem.Name = "RestoreToolStripMenuItem"
+        Me.RestoreToolStripMenuItem.Size = New System.Drawing.Size(152, 22)
+        Me.RestoreToolStripMenuItem.Text = "&Restore"
         '
         'MaximizeToolStripMenuItem
         '
@@ -206,7 +206,7 @@ Partial Class Form1
     Friend WithEvents MinimizeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents MaximizeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents AboutToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RestoreToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SwarmToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents StackToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem

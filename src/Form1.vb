@@ -111,7 +111,7 @@ Public Class Form1
         CoverWholeScreen(Me)
     End Sub
 
-    Private Sub ToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem1.Click
+    Private Sub RestoreToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RestoreToolStripMenuItem.Click
         Me.WindowState = FormWindowState.Normal
         Me.Text = "diggSaver"
         Me.ControlBox = True

@@ -48,7 +48,7 @@ Public Class Form1Tests
     <Fact>
     Public Sub RestoreMaximizeAndMinimize()
         Dim frm As Form1 = StartForm1()
-        frm.ToolStripMenuItem1.PerformClick()
+        frm.RestoreToolStripMenuItem.PerformClick()
         Assert.Equal(FormBorderStyle.Sizable, frm.FormBorderStyle)
         Assert.Equal("diggSaver", frm.Text)
         Assert.True(frm.ControlBox)
@@ -56,7 +56,7 @@ Public Class Form1Tests
         frm.MaximizeToolStripMenuItem.PerformClick()
         AssertBorderlessWithNoCaption(frm)
 
-        frm.ToolStripMenuItem1.PerformClick()
+        frm.RestoreToolStripMenuItem.PerformClick()
         frm.MinimizeToolStripMenuItem.PerformClick()
         AssertBorderlessWithNoCaption(frm)
         frm.Close()
