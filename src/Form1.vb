@@ -70,7 +70,7 @@ Public Class Form1
         Me.Close()
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+    Private Sub btnMenu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMenu.Click
         If MenuStrip1.Visible = False Then
             MenuStrip1.Visible = True
         Else

@@ -22,9 +22,9 @@ Public Class Form1Tests
     <Fact>
     Public Sub MenuButtonShowsAndHidesTheMenu()
         Dim frm As Form1 = StartForm1()
-        frm.Button1.PerformClick()
+        frm.btnMenu.PerformClick()
         Assert.True(frm.MenuStrip1.Visible)
-        frm.Button1.PerformClick()
+        frm.btnMenu.PerformClick()
         Assert.False(frm.MenuStrip1.Visible)
         frm.Close()
     End Sub
