@@ -35,7 +35,7 @@ Partial Class Form1
         Me.RestoreToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.MaximizeToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.AboutToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
+        Me.focusTimer = New System.Windows.Forms.Timer(Me.components)
         Me.refreshPageTimer = New System.Windows.Forms.Timer(Me.components)
         Me.ArcToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.BigSpyToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -151,10 +151,10 @@ Partial Class Form1
         Me.AboutToolStripMenuItem.Size = New System.Drawing.Size(48, 20)
         Me.AboutToolStripMenuItem.Text = "&About"
         '
-        'Timer1
+        'focusTimer
         '
-        Me.Timer1.Enabled = True
-        Me.Timer1.Interval = 1000
+        Me.focusTimer.Enabled = True
+        Me.focusTimer.Interval = 1000
         '
         'refreshPageTimer
         '
@@ -210,7 +210,7 @@ Partial Class Form1
     Friend WithEvents SwarmToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents StackToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents focusTimer As System.Windows.Forms.Timer
     Friend WithEvents refreshPageTimer As System.Windows.Forms.Timer
     Friend WithEvents ArcToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents BigSpyToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem

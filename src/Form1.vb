@@ -139,8 +139,8 @@ Public Class Form1
         Me.WebBrowser1.Url = uri
     End Sub
 
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        ' Timer1 fires every 1000 ms, so focus is taken back within about a second.
+    Private Sub focusTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles focusTimer.Tick
+        ' focusTimer fires every 1000 ms, so focus is taken back within about a second.
         If Me.Focused = False Then Me.Focus()
     End Sub
 
